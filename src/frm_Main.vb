@@ -92,7 +92,6 @@ Public Class frm_Main
             ' 1024 * 1024 * 5 = 5,242,880 bytes.
             spt_SRData.WriteBufferSize = 1024 * 1024 * 5
             spt_SRData.ReadBufferSize = 1024 * 1024 * 5
-            spt_SRData.ReceivedBytesThreshold = 1024 * 1024 * 5
             spt_SRData.DataBits = Val(cmb_DataBits.Text)
             If cmb_StopBits.Text = "1.5" Then
                 spt_SRData.StopBits = System.IO.Ports.StopBits.OnePointFive
