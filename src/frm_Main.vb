@@ -192,7 +192,7 @@ Public Class frm_Main
             ' untouched.
             If uint_DataNum = 0 Then Exit Sub
             If uint_DataNum <= 0 Or uint_DataNum > 9999 Then
-                MsgBox("输入错误，数目范围应在:1-1024之间！请重新输入", MsgBoxStyle.Exclamation)
+                MsgBox("输入错误，数目范围应在:1-9999之间！请重新输入", MsgBoxStyle.Exclamation)
             Else
                 Exit Do
             End If

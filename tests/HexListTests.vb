@@ -9,7 +9,7 @@ Public Class HexListTests
             Assert.Empty(Answering(AddressOf form.btn_Cre.PerformClick, "4"))
             Assert.Equal({"0001:0x00", "0002:0x00", "0003:0x00", "0004:0x00"}, Items(form))
             Dim messages = Answering(AddressOf form.btn_Cre.PerformClick, "10000", "0")
-            Assert.StartsWith("输入错误", messages.Single())
+            Assert.Equal({"输入错误，数目范围应在:1-9999之间！请重新输入"}, messages)
             Assert.Equal(4, form.lst_HexData.Items.Count)
             form.Btn_Clr.PerformClick()
             Assert.Empty(Items(form))
