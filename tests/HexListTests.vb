@@ -20,15 +20,16 @@ Public Class HexListTests
     Public Sub DoubleClickEditsTheSelectedItem()
         Using form = OpenPort(ShowMain())
             Answering(AddressOf form.btn_Cre.PerformClick, "2")
-            Assert.Equal({"您还没有选中任何项目！"}, Answering(Sub() Raise(form.lst_HexData, "DoubleClick", EventArgs.Empty)))
+            Dim doubleClick As Action = Sub() Raise(form.lst_HexData, "DoubleClick", EventArgs.Empty)
+            Assert.Equal({"您还没有选中任何项目！"}, Answering(doubleClick))
             form.lst_HexData.SelectedIndex = 1
-            Assert.Empty(Answering(Sub() Raise(form.lst_HexData, "DoubleClick", EventArgs.Empty), "a"))
+            Assert.Empty(Answering(doubleClick, "a"))
             Assert.Equal({"0001:0x00", "0002:0x0A"}, Items(form))
             form.lst_HexData.SelectedIndex = 1
-            Assert.Empty(Answering(Sub() Raise(form.lst_HexData, "DoubleClick", EventArgs.Empty), "3fz"))
+            Assert.Empty(Answering(doubleClick, "3fz"))
             Assert.Equal({"0001:0x00", "0002:0x3F"}, Items(form))
             form.lst_HexData.SelectedIndex = 0
-            Assert.Equal({"输入数据不能为空！"}, Answering(Sub() Raise(form.lst_HexData, "DoubleClick", EventArgs.Empty), ""))
+            Assert.Equal({"输入数据不能为空！"}, Answering(doubleClick, ""))
             Assert.Equal({"0001:0x00", "0002:0x3F"}, Items(form))
         End Using
     End Sub
