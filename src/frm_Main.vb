@@ -30,10 +30,6 @@ Public Class frm_Main
     End Sub
 
     Private Sub frm_Main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' The receive thread writes to txt_ReData, txt_RedataF and stpb_Redata directly. Without
-        ' this switch those calls throw a cross-thread exception under the debugger, and the empty
-        ' Catch in tm_ReData_Tick would hide it, so nothing would be shown.
-        Control.CheckForIllegalCrossThreadCalls = False
         Dim strPortList() As String = System.IO.Ports.SerialPort.GetPortNames()
         Dim cmb_Item As String
         Dim strRecord As String
@@ -307,44 +303,48 @@ Public Class frm_Main
                 ' BytesToRead throws while the port is closed. The Catch below turns that into a
                 ' 50 ms idle wait, so the thread runs from start-up whether or not a port is open.
                 uint_NumByte = spt_SRData.BytesToRead
-                stpb_Redata.Minimum = 1
-                stpb_Redata.Maximum = uint_NumByte
-                strReData = ""
-                strReDataF = ""
-                If uint_NumByte > 0 Then
-                    uint_ReData += uint_NumByte
-                    ReDim byt_RBuf(uint_NumByte - 1)
-                    spt_SRData.Read(byt_RBuf, 0, uint_NumByte)
-                    For i = 0 To uint_NumByte - 1
-                        ' The text view gets every byte; the numbered hex view is built only while
-                        ' chk_EnHex is ticked.
-                        strReData = strReData & Chr(byt_RBuf(i))
-                        ' Value runs from 1 to uint_NumByte, matching the Minimum and Maximum set
-                        ' above.
-                        stpb_Redata.Value = i + 1
-                        uint_ListNum += 1
-                        If chk_EnHex.Checked = True Then
-                            ' Each hex line looks like "0000001  0x41  'A'". The number keeps
-                            ' counting across reads until btn_ClrArrData resets it. Bytes outside
-                            ' printable ASCII 32–126 are shown as ''.
-                            strReDataF = strReDataF & Format(uint_ListNum, "0000000") & "  "
-                            If Len(Hex(byt_RBuf(i))) = 1 Then
-                                strReDataF = strReDataF & "0x0" & Hex(byt_RBuf(i)) & "  "
-                            Else
-                                strReDataF = strReDataF & "0x" & Hex(byt_RBuf(i)) & "  "
+                ' The bytes are taken and shown on the UI thread, which also clears the views and
+                ' counters, so the two never work on them at once.
+                Me.Invoke(Sub()
+                    stpb_Redata.Minimum = 1
+                    stpb_Redata.Maximum = uint_NumByte
+                    strReData = ""
+                    strReDataF = ""
+                    If uint_NumByte > 0 Then
+                        uint_ReData += uint_NumByte
+                        ReDim byt_RBuf(uint_NumByte - 1)
+                        spt_SRData.Read(byt_RBuf, 0, uint_NumByte)
+                        For i = 0 To uint_NumByte - 1
+                            ' The text view gets every byte; the numbered hex view is built only while
+                            ' chk_EnHex is ticked.
+                            strReData = strReData & Chr(byt_RBuf(i))
+                            ' Value runs from 1 to uint_NumByte, matching the Minimum and Maximum set
+                            ' above.
+                            stpb_Redata.Value = i + 1
+                            uint_ListNum += 1
+                            If chk_EnHex.Checked = True Then
+                                ' Each hex line looks like "0000001  0x41  'A'". The number keeps
+                                ' counting across reads until btn_ClrArrData resets it. Bytes outside
+                                ' printable ASCII 32–126 are shown as ''.
+                                strReDataF = strReDataF & Format(uint_ListNum, "0000000") & "  "
+                                If Len(Hex(byt_RBuf(i))) = 1 Then
+                                    strReDataF = strReDataF & "0x0" & Hex(byt_RBuf(i)) & "  "
+                                Else
+                                    strReDataF = strReDataF & "0x" & Hex(byt_RBuf(i)) & "  "
+                                End If
+                                If (byt_RBuf(i) >= 32 And byt_RBuf(i) <= 126) Then
+                                    strReDataF = strReDataF & "'" & Chr(byt_RBuf(i)) & "'"
+                                Else
+                                    strReDataF = strReDataF & "''"
+                                End If
+                                strReDataF = strReDataF & vbCrLf
                             End If
-                            If (byt_RBuf(i) >= 32 And byt_RBuf(i) <= 126) Then
-                                strReDataF = strReDataF & "'" & Chr(byt_RBuf(i)) & "'"
-                            Else
-                                strReDataF = strReDataF & "''"
-                            End If
-                            strReDataF = strReDataF & vbCrLf
-                        End If
-                    Next
-                    uint_LastListNum = uint_ListNum
-                    txt_ReData.AppendText(strReData)
-                    txt_RedataF.AppendText(strReDataF)
-                End If
+                        Next
+                        uint_LastListNum = uint_ListNum
+                        txt_ReData.AppendText(strReData)
+                        txt_RedataF.AppendText(strReDataF)
+                    End If
+                End Sub)
 
             Catch ex As Exception
 

@@ -103,9 +103,13 @@ Public Class PortTests
     <Fact>
     Public Sub ReceivedBytesShowAsTextAndNumberedHexLines()
         Using device = DeviceEnd(), form = OpenPort(ShowMain())
+            Dim writers As New HashSet(Of Integer)
+            AddHandler form.txt_ReData.TextChanged, Sub() writers.Add(Threading.Thread.CurrentThread.ManagedThreadId)
+            AddHandler form.txt_RedataF.TextChanged, Sub() writers.Add(Threading.Thread.CurrentThread.ManagedThreadId)
             form.chk_EnHex.Checked = True
             device.Write("AB")
             Assert.True(Until(Function() form.txt_ReData.Text = "AB"))
+            Assert.Equal({Threading.Thread.CurrentThread.ManagedThreadId}, writers)
             device.Write({CByte(1)}, 0, 1)
             Assert.True(Until(Function() form.txt_ReData.Text = "AB" & Chr(1)))
             Assert.Equal("0000001  0x41  'A'" & vbCrLf & "0000002  0x42  'B'" & vbCrLf & "0000003  0x01  ''" & vbCrLf, form.txt_RedataF.Text)
