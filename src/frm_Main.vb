@@ -398,7 +398,13 @@ Public Class frm_Main
             Exit Sub
         End If
 
-        strSend(0) = Asc(e.KeyChar)
+        ' A character that takes two bytes in the system code page, as one from a Chinese input
+        ' method does, goes out as "?", as btn_SeAsc's ASCII encoding sends it.
+        If Asc(e.KeyChar) < 0 Or Asc(e.KeyChar) > 255 Then
+            strSend(0) = Asc("?")
+        Else
+            strSend(0) = Asc(e.KeyChar)
+        End If
         spt_SRData.Write(strSend, 0, 1)
         strAscii = Chr(strSend(0))
         txt_Sented.AppendText(strAscii)

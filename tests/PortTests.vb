@@ -95,6 +95,16 @@ Public Class PortTests
             Raise(form.txt_SeData, "KeyPress", New KeyPressEventArgs("A"c))
             Assert.Equal({CByte(&H41)}, ReadBytes(device, 1))
             Assert.Equal("A", form.txt_Sented.Text)
+            ' Under a Chinese code page Asc gives a character from an input method as two bytes.
+            Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("zh-CN")
+            Try
+                Raise(form.txt_SeData, "KeyPress", New KeyPressEventArgs("中"c))
+            Finally
+                Threading.Thread.CurrentThread.CurrentCulture = culture
+            End Try
+            Assert.Equal({CByte(Asc("?"))}, ReadBytes(device, 1))
+            Assert.Equal("A?", form.txt_Sented.Text)
             Raise(form.chk_KeyMode, "Click", EventArgs.Empty)
             Assert.True(form.btn_SeAsc.Enabled)
         End Using
