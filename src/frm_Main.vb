@@ -311,14 +311,14 @@ Public Class frm_Main
                     strReData = ""
                     strReDataF = ""
                     If uint_NumByte > 0 Then
-                        uint_ReData += uint_NumByte
                         ReDim byt_RBuf(uint_NumByte - 1)
-                        spt_SRData.Read(byt_RBuf, 0, uint_NumByte)
+                        uint_NumByte = spt_SRData.Read(byt_RBuf, 0, uint_NumByte)
+                        uint_ReData += uint_NumByte
                         For i = 0 To uint_NumByte - 1
                             ' The text view gets every byte; the numbered hex view is built only while
                             ' chk_EnHex is ticked.
                             strReData = strReData & Chr(byt_RBuf(i))
-                            ' Value runs from 1 to uint_NumByte, matching the Minimum and Maximum set
+                            ' Value runs from 1 to uint_NumByte, within the Minimum and Maximum set
                             ' above.
                             stpb_Redata.Value = i + 1
                             uint_ListNum += 1
