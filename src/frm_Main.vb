@@ -442,6 +442,7 @@ Public Class frm_Main
                 MsgBox("保存成功！", MsgBoxStyle.Information)
             End If
         Catch ex As Exception
+            MsgBox("错误：保存失败！原因：" & Err.Description, MsgBoxStyle.Exclamation)
         End Try
 
     End Sub
@@ -463,6 +464,7 @@ Public Class frm_Main
                 End While
                 IniF.Close()
             Catch ex As Exception
+                MsgBox("错误：读取失败！原因：" & Err.Description, MsgBoxStyle.Exclamation)
             End Try
         End If
     End Sub
