@@ -65,7 +65,7 @@ Public Class frm_Main
         End Try
 
 
-        thd_RData = New Thread(AddressOf tm_ReData_Tick)
+        thd_RData = New Thread(AddressOf thd_RData_Run)
         thd_RData.Start()
     End Sub
 
@@ -293,7 +293,7 @@ Public Class frm_Main
         txt_SeData.Text = ""
     End Sub
 
-    Private Sub tm_ReData_Tick()
+    Private Sub thd_RData_Run()
         Dim strReData As String
         Dim strReDataF As String
         Dim i, uint_NumByte As UInteger
