@@ -179,15 +179,15 @@ Public Class frm_Main
     End Sub
 
     Private Sub btn_Cre_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Cre.Click
-        Dim uint_DataNum As Double
+        Dim dbl_DataNum As Double
         Dim i As Integer
 
         Do
-            uint_DataNum = Val(InputBox("请输入要生成的数据数目(1-9999)：", , "1"))
+            dbl_DataNum = Val(InputBox("请输入要生成的数据数目(1-9999)：", , "1"))
             ' Cancel in InputBox returns "", which Val turns into 0, so cancelling leaves the list
             ' untouched.
-            If uint_DataNum = 0 Then Exit Sub
-            If uint_DataNum <= 0 Or uint_DataNum > 9999 Then
+            If dbl_DataNum = 0 Then Exit Sub
+            If dbl_DataNum <= 0 Or dbl_DataNum > 9999 Then
                 MsgBox("输入错误，数目范围应在:1-9999之间！请重新输入", MsgBoxStyle.Exclamation)
             Else
                 Exit Do
@@ -197,7 +197,7 @@ Public Class frm_Main
         lst_HexData.Items.Clear()
         ' Format "0000" keeps the index prefix at five characters ("0001:"), which the Left(…, 5)
         ' and Left(…, 7) edits rely on. That is why the count stops at 9999.
-        For i = 1 To uint_DataNum
+        For i = 1 To dbl_DataNum
             lst_HexData.Items.Add(Format(i, "0000") & ":" & "0x00")
         Next
     End Sub
@@ -389,7 +389,7 @@ Public Class frm_Main
     End Sub
 
     Private Sub txt_SeData_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_SeData.KeyPress
-        Dim strSend(0) As Byte
+        Dim byt_Send(0) As Byte
         Dim strAscii As String
 
         If chk_KeyMode.Checked = False Then Exit Sub
@@ -401,12 +401,12 @@ Public Class frm_Main
         ' A character that takes two bytes in the system code page, as one from a Chinese input
         ' method does, goes out as "?", as btn_SeAsc's ASCII encoding sends it.
         If Asc(e.KeyChar) < 0 Or Asc(e.KeyChar) > 255 Then
-            strSend(0) = Asc("?")
+            byt_Send(0) = Asc("?")
         Else
-            strSend(0) = Asc(e.KeyChar)
+            byt_Send(0) = Asc(e.KeyChar)
         End If
-        spt_SRData.Write(strSend, 0, 1)
-        strAscii = Chr(strSend(0))
+        spt_SRData.Write(byt_Send, 0, 1)
+        strAscii = Chr(byt_Send(0))
         txt_Sented.AppendText(strAscii)
         uint_SentData += 1
     End Sub
