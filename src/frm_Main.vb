@@ -236,7 +236,6 @@ Public Class frm_Main
 
     Private Sub btn_Set1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Set1.Click
         Dim j As UInteger
-        Dim strList As String
 
         If (lst_HexData.SelectedIndices.Count = 0) Then
             MsgBox("您还没有选定任何项目！", MsgBoxStyle.Exclamation)
@@ -245,15 +244,13 @@ Public Class frm_Main
         For j = 0 To lst_HexData.Items.Count - 1
             If (lst_HexData.SelectedIndices.Contains(j)) Then
                 ' Left 7 keeps "NNNN:0x", and only the two hex digits are replaced.
-                strList = Strings.Left(lst_HexData.Items(j), 7)
-                lst_HexData.Items(j) = strList & "FF"
+                lst_HexData.Items(j) = Strings.Left(lst_HexData.Items(j), 7) & "FF"
             End If
         Next
     End Sub
 
     Private Sub btn_Set0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Set0.Click
         Dim j As UInteger
-        Dim strList As String
 
         If (lst_HexData.SelectedIndices.Count = 0) Then
             MsgBox("您还没有选定任何项目！", MsgBoxStyle.Exclamation)
@@ -261,8 +258,7 @@ Public Class frm_Main
         End If
         For j = 0 To lst_HexData.Items.Count - 1
             If (lst_HexData.SelectedIndices.Contains(j)) Then
-                strList = Strings.Left(lst_HexData.Items(j), 7)
-                lst_HexData.Items(j) = strList & "00"
+                lst_HexData.Items(j) = Strings.Left(lst_HexData.Items(j), 7) & "00"
             End If
         Next
     End Sub
@@ -390,7 +386,6 @@ Public Class frm_Main
 
     Private Sub txt_SeData_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_SeData.KeyPress
         Dim byt_Send(0) As Byte
-        Dim strAscii As String
 
         If chk_KeyMode.Checked = False Then Exit Sub
         If (spt_SRData.IsOpen = False) Then
@@ -406,8 +401,7 @@ Public Class frm_Main
             byt_Send(0) = Asc(e.KeyChar)
         End If
         spt_SRData.Write(byt_Send, 0, 1)
-        strAscii = Chr(byt_Send(0))
-        txt_Sented.AppendText(strAscii)
+        txt_Sented.AppendText(Chr(byt_Send(0)))
         uint_SentData += 1
     End Sub
 
